@@ -1,0 +1,3 @@
+Public Class Form2
+    ' Holds the loaded recipe table for the search; nothing shows this form.
+End Class
