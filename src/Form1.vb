@@ -53,9 +53,7 @@ Public Class Form1
             End
         End Try
 
-        ' The String argument converts to its first character, CR, so every line after the first
-        ' still begins with LF.
-        s = rl.Split(vbNewLine)
+        s = Split(rl, vbNewLine)
         Try
             tss1.Text = "正在装入合成表文件..."
             For i As Integer = 0 To s.Length - 1
@@ -134,10 +132,9 @@ Public Class Form1
             End
         End Try
 
-        s = rl.Split(vbNewLine)
+        s = Split(rl, vbNewLine)
 
-        ' Rows are added after the current ones without clearing, so each click appends the whole
-        ' table again.
+        ListView2.Items.Clear()
         Try
             For i As Integer = 0 To s.Length - 1
                 Dim s1 As String() = s(i).Split("-")
@@ -225,8 +222,7 @@ Public Class Form1
     End Sub
 
     Private Sub ListView2_Click(sender As Object, e As EventArgs) Handles ListView2.Click
-        ' This drops the first three characters, and it throws for text shorter than three.
-        tb1.Text = ListView2.SelectedItems(0).Text.Substring(3)
+        tb1.Text = ListView2.SelectedItems(0).Text
     End Sub
 
     Private Sub 导出ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 导出ToolStripMenuItem.Click
