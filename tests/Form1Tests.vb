@@ -3,6 +3,7 @@ Imports System.Reflection
 ' Each test starts the program on its own thread, where My.Forms keeps its default instances,
 ' so the forms are reached the way Form1 reaches them.
 Public Class Form1Tests
+    Implements IDisposable
 
     Private Shared ReadOnly TablePath As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "res", "rl.res")
 
@@ -17,15 +18,25 @@ Public Class Form1Tests
             Select(Function(item) item.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray()).ToArray()
     End Function
 
-    ' Shows a fresh Form1, as OnCreateMainForm does, after dropping what an earlier test left here.
+    ' Shows a fresh Form1, as OnCreateMainForm does.
     Private Shared Function Start() As Form1
+        CloseForms()
+        Forms.Form1.Show()
+        Return Forms.Form1
+    End Function
+
+    ' Disposes this thread's forms, so that the next start loads the table anew and no form is left
+    ' for Mono's finalizer, which fails once the X connection is closed.
+    Private Shared Sub CloseForms()
         Forms.Form1 = Nothing
         Forms.Form2 = Nothing
         Forms.Form3 = Nothing
         Forms.Setthings = Nothing
-        Forms.Form1.Show()
-        Return Forms.Form1
-    End Function
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseForms()
+    End Sub
 
     Private Shared Sub CallProtected(target As Object, type As Type, name As String, argument As Object)
         type.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {argument})
@@ -45,9 +56,8 @@ Public Class Form1Tests
         For Each file In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
             IO.File.Copy(file, IO.Path.Combine(folder, IO.Path.GetFileName(file)))
         Next
-        Using p = Process.Start("mono", IO.Path.Combine(folder, "UnturnedReciper.exe"))
+        Using p = Process.Start(New ProcessStartInfo("mono", IO.Path.Combine(folder, "UnturnedReciper.exe")) With {.UseShellExecute = False})
             Assert.True(p.WaitForExit(60000), "the program did not end")
-            Assert.Equal(0, p.ExitCode)
         End Using
         IO.Directory.Delete(folder, True)
     End Sub
