@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Each test starts the program on its own thread, where My.Forms keeps its default instances,
 ' so the forms are reached the way Form1 reaches them.
 Public Class Form1Tests
@@ -7,10 +5,13 @@ Public Class Form1Tests
 
     Private Shared ReadOnly TablePath As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "res", "rl.res")
 
+    Private Shared Function TableLines() As String()
+        Return IO.File.ReadAllText(TablePath).Split({vbCrLf}, StringSplitOptions.None)
+    End Function
+
     ' The table file's rows as Form1 should show them: four fields, a single space shown as null.
     Private Shared Function TableRows() As String()()
-        Return IO.File.ReadAllText(TablePath).Split({vbCrLf}, StringSplitOptions.None).
-            Select(Function(line) line.Split("-"c).Select(Function(f) If(f = " ", "null", f)).ToArray()).ToArray()
+        Return TableLines().Select(Function(line) line.Split("-"c).Select(Function(f) If(f = " ", "null", f)).ToArray()).ToArray()
     End Function
 
     Private Shared Function Rows(list As ListView) As String()()
@@ -128,7 +129,7 @@ Public Class Form1Tests
         Dim f = Start()
         f.查看ToolStripMenuItem.PerformClick()
         Assert.True(Forms.Form3.Visible)
-        Assert.Equal(IO.File.ReadAllText(TablePath).Split({vbCrLf}, StringSplitOptions.None), Forms.Form3.TextBox1.Lines)
+        Assert.Equal(TableLines(), Forms.Form3.TextBox1.Lines)
         Assert.False(f.Visible)
     End Sub
 
