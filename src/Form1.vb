@@ -58,8 +58,9 @@ Public Class Form1
             tss1.Text = "正在装入合成表文件..."
             For i As Integer = 0 To s.Length - 1
                 ' Each line is material1-material2-tool-product. A line with fewer than four
-                ' fields throws, and the catch below stops loading, so later lines are skipped.
+                ' fields, such as the empty one after a final line break, is skipped.
                 Dim s1 As String() = s(i).Split("-")
+                If s1.Length < 4 Then Continue For
 
                 rlm = New ListViewItem
                 If s1(0) = " " Then
@@ -138,6 +139,7 @@ Public Class Form1
         Try
             For i As Integer = 0 To s.Length - 1
                 Dim s1 As String() = s(i).Split("-")
+                If s1.Length < 4 Then Continue For
 
                 rlm = New ListViewItem
                 If s1(0) = " " Then
