@@ -33,7 +33,7 @@ Public Class Form1
         Dim controlb As String = GetSetting("UNTREC", "Setthings", "Control", "T")
 
         Try
-            Call RegisterHotKey(Me.Handle, 0, MOD_CONTROL, Asc(controlb))
+            If Not RegisterHotKey(Me.Handle, 0, MOD_CONTROL, Asc(controlb)) Then MsgBox("注册热键失败！")
         Catch
             MsgBox("注册热键失败！")
         End Try
@@ -87,11 +87,10 @@ Public Class Form1
                     rlm.SubItems.Add(s1(3))
                 End If
             Next
+            tss1.Text = "程序准备就绪！"
         Catch ex As Exception
             tss1.Text = "无法正常装入合成表文件！"
         End Try
-
-        tss1.Text = "程序准备就绪！"
 
     End Sub
 
