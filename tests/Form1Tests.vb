@@ -45,13 +45,13 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub StartLoadsEveryRowOfTheTable()
+        Dim expected = TableRows()
         Dim f = Start()
         Assert.Equal("程序准备就绪！", f.tss1.Text)
-        Assert.Equal(TableRows(), Rows(Forms.Form2.ListView1))
+        Assert.Equal(expected, Rows(Forms.Form2.ListView1))
 
         ' After a final line break comes an empty line, which is no row here or in 合成表.
         Dim table = IO.File.ReadAllBytes(TablePath)
-        Dim expected = TableRows()
         IO.File.AppendAllText(TablePath, vbCrLf)
         Try
             f = Start()
