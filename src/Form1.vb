@@ -173,7 +173,7 @@ Public Class Form1
     ''' Button5 is the AcceptButton, so Enter also runs the search.
     ''' </summary>
     Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click, Button5.Click
-        Dim cunt2 As Integer
+        Dim column As Integer
 
         If tb1.Text = "" Then
             tss1.Text = "请先输入要查询的内容！"
@@ -186,11 +186,11 @@ Public Class Form1
 
         For i As Integer = 0 To Form2.ListView1.Items.Count - 1
             Dim rlm2 As ListViewItem
-            cunt2 = 0
-            Do While cunt2 <= 3
+            column = 0
+            Do While column <= 3
                 ' InStr returns 0 when absent and compares case-sensitively. Exit Do adds a row
                 ' once even when several columns match.
-                If InStr(Form2.ListView1.Items(i).SubItems(cunt2).Text.ToString(), tb1.Text) Then
+                If InStr(Form2.ListView1.Items(i).SubItems(column).Text.ToString(), tb1.Text) Then
                     rlm2 = New ListViewItem
                     rlm2 = ListView2.Items.Add(Form2.ListView1.Items(i).SubItems(0).Text.ToString())
                     rlm2.SubItems.Add(Form2.ListView1.Items(i).SubItems(1).Text.ToString())
@@ -198,7 +198,7 @@ Public Class Form1
                     rlm2.SubItems.Add(Form2.ListView1.Items(i).SubItems(3).Text.ToString())
                     Exit Do
                 End If
-                cunt2 += 1
+                column += 1
             Loop
             tss1.Text = "查询完毕，就绪。"
         Next
