@@ -62,7 +62,6 @@ Public Class Form1
                 Dim s1 As String() = s(i).Split("-")
                 If s1.Length < 4 Then Continue For
 
-                rlm = New ListViewItem
                 If s1(0) = " " Then
                     ' The search reads Form2's list, so it must be filled here before any search
                     ' runs.
@@ -140,7 +139,6 @@ Public Class Form1
                 Dim s1 As String() = s(i).Split("-")
                 If s1.Length < 4 Then Continue For
 
-                rlm = New ListViewItem
                 If s1(0) = " " Then
                     rlm = ListView2.Items.Add("null")
                 Else
@@ -190,12 +188,11 @@ Public Class Form1
             Do While column <= 3
                 ' InStr returns 0 when absent and compares case-sensitively. Exit Do adds a row
                 ' once even when several columns match.
-                If InStr(Form2.ListView1.Items(i).SubItems(column).Text.ToString(), tb1.Text) Then
-                    rlm2 = New ListViewItem
-                    rlm2 = ListView2.Items.Add(Form2.ListView1.Items(i).SubItems(0).Text.ToString())
-                    rlm2.SubItems.Add(Form2.ListView1.Items(i).SubItems(1).Text.ToString())
-                    rlm2.SubItems.Add(Form2.ListView1.Items(i).SubItems(2).Text.ToString())
-                    rlm2.SubItems.Add(Form2.ListView1.Items(i).SubItems(3).Text.ToString())
+                If InStr(Form2.ListView1.Items(i).SubItems(column).Text, tb1.Text) Then
+                    rlm2 = ListView2.Items.Add(Form2.ListView1.Items(i).SubItems(0).Text)
+                    rlm2.SubItems.Add(Form2.ListView1.Items(i).SubItems(1).Text)
+                    rlm2.SubItems.Add(Form2.ListView1.Items(i).SubItems(2).Text)
+                    rlm2.SubItems.Add(Form2.ListView1.Items(i).SubItems(3).Text)
                     Exit Do
                 End If
                 column += 1
